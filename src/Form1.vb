@@ -95,7 +95,7 @@ Public Class Form1
             ' Dir returns only the file name, or "" when nothing matches, so it is compared with
             ' the last path segment.
             Dim strTemp As String = Dir(strFilename)
-            Dim arrstrFilename() As String = Split(strFilename, "\")
+            Dim arrstrFilename() As String = Split(strFilename, Path.DirectorySeparatorChar)
 
             If strTemp = arrstrFilename(arrstrFilename.GetUpperBound(0)) Then
                 'File does exist
@@ -275,8 +275,8 @@ Public Class Form1
         Dim tmp As String = ""
         Dim totalsecondsperc As Double
         ' Scans at most 11 stderr lines for the "Duration: h:m:s.f" header and stops at the first
-        ' nonzero total.
-        While breaked = False And (icount <= 10)
+        ' nonzero total, or at the end of the output, so tmp keeps ffmpeg's last line.
+        While breaked = False And (icount <= 10) And Not process.StandardError.EndOfStream
 
             tmp = process.StandardError.ReadLine
 
@@ -315,7 +315,7 @@ Public Class Form1
         If totalsecondsperc <> 0 Then
             ' Every stderr line goes to SetProg for display. All lines are also collected in all
             ' so the error branch can show ffmpeg's last message.
-            While process.HasExited = False
+            While Not process.StandardError.EndOfStream
                 SetProg(outputline, totalsecondsperc)
                 outputline = process.StandardError.ReadLine
                 all = all + outputline + vbCrLf
@@ -327,6 +327,7 @@ Public Class Form1
         End If
 
         all = all + process.StandardError.ReadToEnd
+        process.WaitForExit()
 
         ' Cancelled is checked only after a nonzero exit code, because Kill ends ffmpeg with a
         ' failure code.
