@@ -59,6 +59,39 @@ Module Ui
         Return texts
     End Function
 
+    Sub WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 60)
+        Dim deadline As Date = Now.AddSeconds(seconds)
+        While Not condition() AndAlso Now < deadline
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+    End Sub
+
+    ''' <summary>Runs a program from Debian's packages and returns what it printed.</summary>
+    Function Run(ByVal program As String, ByVal arguments As String) As String
+        Dim info As New ProcessStartInfo(program, arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using started As Process = Process.Start(info)
+            Dim output As String = started.StandardOutput.ReadToEnd()
+            started.WaitForExit()
+            Return output
+        End Using
+    End Function
+
+    ''' <summary>Makes a test video (mpeg4 at 300 kbit/s) with a sine tone (mp2 at 96 kbit/s).</summary>
+    Function MakeInput(ByVal folder As String, ByVal seconds As Integer, Optional ByVal size As String = "320x240", Optional ByVal rate As Integer = 25) As String
+        Dim input As String = Path.Combine(folder, "in.mp4")
+        Run("ffmpeg", "-v error -y -f lavfi -i testsrc=duration=" & seconds & ":size=" & size & ":rate=" & rate & " -f lavfi -i sine=duration=" & seconds & ":sample_rate=16000 -c:v mpeg4 -b:v 300k -c:a mp2 -b:a 96k """ & input & """")
+        Return input
+    End Function
+
+    Function PrivateField(ByVal target As Object, ByVal name As String) As Object
+        Return target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
+    End Function
+
+    Function CallPrivate(ByVal target As Object, ByVal name As String, ParamArray arguments() As Object) As Object
+        Return target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, arguments)
+    End Function
+
     ''' <summary>Serves body with status to every request on a free port of 127.0.0.1.</summary>
     Function Serve(ByVal body As Byte(), Optional ByVal status As Integer = 200) As HttpListener
         Dim probe As New Sockets.TcpListener(IPAddress.Loopback, 0)

@@ -5,7 +5,7 @@ Public Class WindowsTests
     Private ReadOnly main As ObmeRo.Form1 = StartMain()
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
+        Messages(AddressOf CloseAll, count:=0)
     End Sub
 
     <Fact>
