@@ -16,8 +16,8 @@ Public Class ConversionTests
         Return main.Controls("strFiledestination").Text
     End Function
 
-    Private Function Convert(Optional ByVal count As Integer = 1) As List(Of String)
-        Return Messages(Sub() main.PictureBox1_Click(Nothing, EventArgs.Empty), count)
+    Private Function Convert() As List(Of String)
+        Return Messages(Sub() main.PictureBox1_Click(Nothing, EventArgs.Empty))
     End Function
 
     Private Function Probe(ByVal file As String, ByVal entries As String) As String
