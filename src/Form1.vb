@@ -321,9 +321,14 @@ Public Class Form1
                 all = all + outputline + vbCrLf
             End While
         Else
-            If Not process.HasExited Then
-                process.Kill()
-            End If
+            ' ffmpeg may end between HasExited and Kill, and Kill then throws one of these.
+            Try
+                If Not process.HasExited Then
+                    process.Kill()
+                End If
+            Catch ex As InvalidOperationException
+            Catch ex As System.ComponentModel.Win32Exception
+            End Try
         End If
 
         all = all + process.StandardError.ReadToEnd

@@ -33,10 +33,10 @@ Module Ui
     End Sub
 
     ''' <summary>
-    ''' Runs action, then pumps messages until count message boxes have shown (or the time is up),
+    ''' Runs action, then pumps messages until count message boxes have shown (for a minute at most),
     ''' answering each with answer. Returns their texts.
     ''' </summary>
-    Function Messages(ByVal action As Action, Optional ByVal count As Integer = 1, Optional ByVal answer As DialogResult = DialogResult.OK, Optional ByVal seconds As Integer = 60) As List(Of String)
+    Function Messages(ByVal action As Action, Optional ByVal count As Integer = 1, Optional ByVal answer As DialogResult = DialogResult.OK) As List(Of String)
         Dim texts As New List(Of String)
         Dim answered As New HashSet(Of Form)
         Dim ticker As New Timer With {.Interval = 50}
@@ -50,11 +50,7 @@ Module Ui
                                 End Sub
         ticker.Start()
         action()
-        Dim deadline As Date = Now.AddSeconds(seconds)
-        While texts.Count < count AndAlso Now < deadline
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        End While
+        WaitFor(Function() texts.Count >= count)
         ticker.Dispose()
         Return texts
     End Function
