@@ -49,12 +49,12 @@ Public Class Form1
         End With
 
         process.Start()
-        process.WaitForExit()
 
         Dim breaked As Boolean = False
         Dim videooutput_error As Boolean = False
         Dim waitexit As Boolean = False
         Dim test As String = process.StandardOutput.ReadToEnd
+        process.WaitForExit()
         Dim show As String = ""
         Dim splitarray
         icount = "0"

@@ -52,8 +52,11 @@ Public Class ConversionTests
 
     <Fact>
     Public Sub SameAsInputPassesTheBitRatesMediaInfoReports()
-        Choose(MakeInput(folder, 2), "out.avi")
-        CallPrivate(main, "Get_Videodetails")
+        ' A comment longer than a pipe's buffer makes MediaInfo's report longer than that, too.
+        Dim tagged As String = Path.Combine(folder, "tagged.mp4")
+        Run("ffmpeg", "-v error -i """ & MakeInput(folder, 2) & """ -c copy -metadata comment=" & New String("x"c, 70000) & " """ & tagged & """")
+        Choose(tagged, "out.avi")
+        Assert.True(Threading.Tasks.Task.Run(Sub() CallPrivate(main, "Get_Videodetails")).Wait(TimeSpan.FromSeconds(30)))
         CType(main.Controls("strVideobitrate"), ComboBox).SelectedIndex = 1
         CType(main.Controls("strAudiobitrate"), ComboBox).SelectedIndex = 1
         Dim settings As String = CallPrivate(main, "generate_settings")
