@@ -313,10 +313,11 @@ Public Class Form1
         ' Without a usable duration no percentage can be shown, so ffmpeg is stopped and the
         ' nonzero exit leads to the error branch.
         If totalsecondsperc <> 0 Then
-            ' Every stderr line goes to SetProg for display. All lines are also collected in all
-            ' so the error branch can show ffmpeg's last message.
+            ' Every stderr line goes to SetProg for display on the UI thread, until the form is
+            ' closing. All lines are also collected in all so the error branch can show ffmpeg's
+            ' last message.
             While Not process.StandardError.EndOfStream
-                SetProg(outputline, totalsecondsperc)
+                If nomessage = False Then Invoke(New SetProgress(AddressOf SetProg), outputline, totalsecondsperc)
                 outputline = process.StandardError.ReadLine
                 all = all + outputline + vbCrLf
             End While
@@ -338,15 +339,17 @@ Public Class Form1
         ' failure code.
         If process.ExitCode.ToString = 0 Then
 
-            ProgressBar1.Value = 100
-            strProgress.Text = "Progress: 100%"
+            Invoke(New Action(Sub()
+                                  ProgressBar1.Value = 100
+                                  strProgress.Text = "Progress: 100%"
+                              End Sub))
             MsgBox("File successfully converted!")
-            make_clean()
+            Invoke(New makeclean(AddressOf make_clean))
 
         ElseIf cancelled = True Then
 
             MsgBox("The job has been successfully cancelled!")
-            make_clean()
+            Invoke(New makeclean(AddressOf make_clean))
 
         Else
 
@@ -377,7 +380,7 @@ Public Class Form1
                 End If
 
                 MsgBox(displaystring)
-                make_clean()
+                Invoke(New makeclean(AddressOf make_clean))
 
             End If
 
@@ -387,8 +390,7 @@ Public Class Form1
 
     Public Sub make_clean()
 
-        ' This runs on the worker thread. Turning off the cross-thread check for every control
-        ' lets it write to the form directly.
+        ' The worker thread calls this through Invoke, so it writes to the form on the UI thread.
         CheckForIllegalCrossThreadCalls = False
         strFrame.Text = "n/a"
         strFilesize.Text = "n/a"

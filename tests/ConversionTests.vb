@@ -16,8 +16,10 @@ Public Class ConversionTests
         Return main.Controls("strFiledestination").Text
     End Function
 
+    ''' <summary>Converts, answers the message and waits until the form is ready for the next one.</summary>
     Private Function Convert() As List(Of String)
-        Return Messages(Sub() main.PictureBox1_Click(Nothing, EventArgs.Empty))
+        Convert = Messages(Sub() main.PictureBox1_Click(Nothing, EventArgs.Empty))
+        WaitFor(Function() main.Controls("strFileselection").Enabled)
     End Function
 
     Private Function Probe(ByVal file As String, ByVal entries As String) As String
@@ -43,7 +45,10 @@ Public Class ConversionTests
         CType(main.Controls("strVideoresolution"), ComboBox).SelectedIndex = 2
         CType(main.Controls("strAudiobitrate"), ComboBox).SelectedIndex = 5
         main.Controls("strRecordingtime").Text = "2"
+        Dim writesFromOtherThreads As Integer = 0
+        AddHandler main.Controls("strProgress").TextChanged, Sub(sender, e) If CType(sender, Control).InvokeRequired Then writesFromOtherThreads += 1
         Assert.Equal({"File successfully converted!"}, Convert())
+        Assert.Equal(0, writesFromOtherThreads)
         Assert.Equal("msmpeg4v2,176,144" & vbLf & "mp3" & vbLf, Probe(destination, "-show_entries stream=codec_name,width,height"))
         Assert.Equal("64000" & vbLf, Probe(destination, "-select_streams a -show_entries stream=bit_rate"))
         Assert.Equal(2, Math.Round(Val(Probe(destination, "-show_entries format=duration"))))
@@ -70,6 +75,7 @@ Public Class ConversionTests
         StartLongConversion()
         Assert.Equal({"The job has been successfully cancelled!"}, Messages(Sub() main.PictureBox3_Click(Nothing, EventArgs.Empty)))
         Assert.True(Ffmpeg().HasExited)
+        WaitFor(Function() main.Controls("strFileselection").Enabled)
     End Sub
 
     <Fact>
