@@ -467,7 +467,12 @@ Public Class Form1
         PictureBox3.Visible = False
         PictureBox1.Visible = True
         cancelled = True
-        process.Kill()
+        ' ffmpeg may have ended already, and Kill then throws one of these.
+        Try
+            process.Kill()
+        Catch ex As InvalidOperationException
+        Catch ex As System.ComponentModel.Win32Exception
+        End Try
 
     End Sub
 
@@ -633,8 +638,9 @@ Public Class Form1
 
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Try
-            ' HasExited throws InvalidOperationException when no process has been started yet.
-            ' That exception is caught, so the form then closes normally.
+            ' HasExited throws InvalidOperationException when no process has been started yet, and
+            ' Kill throws one of these when ffmpeg has ended while the question showed. Both are
+            ' caught, so the form then closes normally.
             If process.HasExited = False Then
                 Dim AreYouSure As Object = MsgBox("There is still a conversion running. Click OK to cancel the conversion and exit or click CANCEL", MsgBoxStyle.OkCancel, "Error")
                 If AreYouSure = MsgBoxResult.Ok Then
@@ -645,6 +651,7 @@ Public Class Form1
                 End If
             End If
         Catch ex As InvalidOperationException
+        Catch ex As System.ComponentModel.Win32Exception
 
         End Try
     End Sub

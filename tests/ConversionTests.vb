@@ -76,6 +76,12 @@ Public Class ConversionTests
         Assert.Equal({"The job has been successfully cancelled!"}, Messages(Sub() main.PictureBox3_Click(Nothing, EventArgs.Empty)))
         Assert.True(Ffmpeg().HasExited)
         WaitFor(Function() main.Controls("strFileselection").Enabled)
+        ' Cancel clicked once ffmpeg has finished, while its message shows.
+        Choose(MakeInput(folder, 1), "short.avi")
+        main.PictureBox1_Click(Nothing, EventArgs.Empty)
+        WaitFor(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType().Name = "MessageBoxForm"))
+        Assert.Equal({"File successfully converted!"}, Messages(Sub() main.PictureBox3_Click(Nothing, EventArgs.Empty)))
+        WaitFor(Function() main.Controls("strFileselection").Enabled)
     End Sub
 
     <Fact>
