@@ -59,7 +59,7 @@ Public Class Form1
         Dim splitarray
         icount = "0"
         ' Text after the first "Video #0" marker is treated as the video section. With no marker,
-        ' index 1 throws and both bitrates keep their previous values.
+        ' index 1 throws and both bitrates are cleared, so no earlier file's values are used.
         splitarray = Regex.Split(test, "Video #0")
 
         'check 
@@ -67,6 +67,8 @@ Public Class Form1
             test = splitarray(1)
         Catch ex As System.IndexOutOfRangeException
             videooutput_error = True
+            inputVideobitrate = ""
+            inputAudiobitrate = ""
         End Try
 
         If videooutput_error = False Then
