@@ -680,7 +680,13 @@ Public Class Form1
 
     Private Sub CheckForUpdateToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CheckForUpdateToolStripMenuItem.Click
 
-        Dim availableversion As Object = check_for_update(New Uri("http://www.videotools.example/pad.xml"))
+        Dim availableversion As Object
+        Try
+            availableversion = check_for_update(New Uri("http://www.videotools.example/pad.xml"))
+        Catch ex As WebException
+            MsgBox(ex.Message)
+            Exit Sub
+        End Try
 
         ' This is a plain text inequality: any version text other than strVersion, including "",
         ' triggers the prompt.

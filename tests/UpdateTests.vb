@@ -11,4 +11,13 @@ Public Class UpdateTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub CheckForUpdatesShowsWhyTheServerCouldNotBeReached()
+        Dim main As ObmeRo.Form1 = StartMain()
+        Dim address As New Uri("http://www.videotools.example/pad.xml")
+        Dim failure As String = Assert.Throws(Of WebException)(Function() ObmeRo.Form1.check_for_update(address)).Message
+        Assert.Equal({failure}, Messages(Sub() ClickMenu(main, "Help", "Check for updates")))
+        Messages(AddressOf CloseAll, count:=0)
+    End Sub
+
 End Class
