@@ -18,8 +18,9 @@ Public Class ConversionTests
 
     ''' <summary>Converts, answers the message and waits until the form is ready for the next one.</summary>
     Private Function Convert() As List(Of String)
-        Convert = Messages(Sub() main.PictureBox1_Click(Nothing, EventArgs.Empty))
+        Dim texts As List(Of String) = Messages(Sub() main.PictureBox1_Click(Nothing, EventArgs.Empty))
         WaitFor(Function() main.Controls("strFileselection").Enabled)
+        Return texts
     End Function
 
     Private Function Probe(ByVal file As String, ByVal entries As String) As String
