@@ -428,15 +428,15 @@ Public Class Form1
         CheckForIllegalCrossThreadCalls = False
         'All the data goes through here
 
-        Dim sec As String
+        Dim newbitrate As String
         Dim newframe As String = Regex.Match(Progress, "frame=\s*(\d+)").Groups(1).ToString()
         If newframe <> "" Then strFrame.Text = newframe
 
         Dim newsize As String = Regex.Match(Progress, "size=\s*(\d+)").Groups(1).ToString()
         If newsize <> "" Then strFilesize.Text = newsize & " kb"
 
-        sec = Regex.Match(Progress, "bitrate=\s*(\d+\.\d+)").Groups(1).ToString()
-        If sec <> "" Then strBitrate.Text = sec & " kbit/s"
+        newbitrate = Regex.Match(Progress, "bitrate=\s*(\d+\.\d+)").Groups(1).ToString()
+        If newbitrate <> "" Then strBitrate.Text = newbitrate & " kbit/s"
 
         ' Only a seconds.fraction value right after "time=" matches. Any other time format leaves
         ' the progress unchanged.
@@ -447,10 +447,10 @@ Public Class Form1
                 ' Percent = 100 / total * elapsed. For example, a total of 90.5 and a time of
                 ' 45.25 gives 50. Assigning to Integer rounds, and results too large for Integer
                 ' are skipped by the catch.
-                Dim totalsecondsperc As Integer = ((100 / totalseconds) * Val(newtime))
-                If totalsecondsperc > 100 Then totalsecondsperc = 100
-                ProgressBar1.Value = totalsecondsperc
-                strProgress.Text = "Progress: " & totalsecondsperc & "%"
+                Dim percent As Integer = ((100 / totalseconds) * Val(newtime))
+                If percent > 100 Then percent = 100
+                ProgressBar1.Value = percent
+                strProgress.Text = "Progress: " & percent & "%"
             Catch ex As System.OverflowException
 
             End Try
