@@ -494,8 +494,8 @@ Public Class Form1
 
         Dim settings_argument As String = ""
         ' The output extension selects codec options. Types without a case get a single space.
-        Dim record_time As String() = Split(strFiledestination.Text, ".", , vbTextCompare)
-        Dim outputfiletype As String = record_time(record_time.GetUpperBound(0))
+        Dim arrstrFilename As String() = Split(strFiledestination.Text, ".", , vbTextCompare)
+        Dim outputfiletype As String = arrstrFilename(arrstrFilename.GetUpperBound(0))
 
         Select Case outputfiletype
 
