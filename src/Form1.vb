@@ -121,7 +121,7 @@ Public Class Form1
             'Checks if the filetype is correct
 
             Dim OutputFile As String = strFiledestination.Text
-            Dim searchstring As Integer
+            Dim filetypeindex As Integer
             ' The extension is the text after the last dot. A name without a dot compares the
             ' whole path and fails.
             Dim arrstrFilename() As String = Split(OutputFile, ".", , vbTextCompare)
@@ -144,9 +144,9 @@ Public Class Form1
 
             ' BinarySearch needs arrFiletype in alphabetical order. Insert new types in sorted
             ' position or lookups miss.
-            searchstring = arrFiletype.BinarySearch(arrstrFilename(arrstrFilename.GetUpperBound(0)), New System.Collections.CaseInsensitiveComparer)
+            filetypeindex = arrFiletype.BinarySearch(arrstrFilename(arrstrFilename.GetUpperBound(0)), New System.Collections.CaseInsensitiveComparer)
 
-            If searchstring >= 0 Then
+            If filetypeindex >= 0 Then
 
                 'Check if output filetype is 3gp
 
