@@ -53,18 +53,18 @@ Public Class Form1
         Dim breaked As Boolean = False
         Dim videooutput_error As Boolean = False
         Dim waitexit As Boolean = False
-        Dim test As String = process.StandardOutput.ReadToEnd
+        Dim report As String = process.StandardOutput.ReadToEnd
         process.WaitForExit()
         Dim show As String = ""
         Dim splitarray
         icount = "0"
         ' Text after the first "Video #0" marker is treated as the video section. With no marker,
         ' index 1 throws and both bitrates are cleared, so no earlier file's values are used.
-        splitarray = Regex.Split(test, "Video #0")
+        splitarray = Regex.Split(report, "Video #0")
 
         'check 
         Try
-            test = splitarray(1)
+            report = splitarray(1)
         Catch ex As System.IndexOutOfRangeException
             videooutput_error = True
             inputVideobitrate = ""
@@ -78,8 +78,8 @@ Public Class Form1
                 ' The first "N Kbps" in the video section is taken as the video bitrate and the
                 ' next one as the audio bitrate. A missing match yields "", which
                 ' generate_settings reads as "no input bitrate".
-                inputVideobitrate = Regex.Match(test, "(\d+) Kbps").Groups(1).ToString
-                inputAudiobitrate = Regex.Match(test, "(\d+) Kbps").NextMatch().Groups(1).ToString
+                inputVideobitrate = Regex.Match(report, "(\d+) Kbps").Groups(1).ToString
+                inputAudiobitrate = Regex.Match(report, "(\d+) Kbps").NextMatch().Groups(1).ToString
 
             Catch ex As ArgumentNullException
 
