@@ -34,7 +34,6 @@ Public Class Form1
     Private Sub Get_Videodetails()
 
         Dim arg As String
-        Dim icount As Integer
         Dim strMediainfo As String = strFfmpegpath & "\MediaInfo.exe"
         arg = """" & strFileselection.Text & """"
 
@@ -50,14 +49,10 @@ Public Class Form1
 
         process.Start()
 
-        Dim breaked As Boolean = False
         Dim videooutput_error As Boolean = False
-        Dim waitexit As Boolean = False
         Dim report As String = process.StandardOutput.ReadToEnd
         process.WaitForExit()
-        Dim show As String = ""
         Dim splitarray
-        icount = "0"
         ' Text after the first "Video #0" marker is treated as the video section. With no marker,
         ' index 1 throws and both bitrates are cleared, so no earlier file's values are used.
         splitarray = Regex.Split(report, "Video #0")
