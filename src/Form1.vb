@@ -334,7 +334,7 @@ Public Class Form1
 
         ' Cancelled is checked only after a nonzero exit code, because Kill ends ffmpeg with a
         ' failure code.
-        If process.ExitCode.ToString = 0 Then
+        If process.ExitCode = 0 Then
 
             Invoke(New Action(Sub()
                                   ProgressBar1.Value = 100
@@ -395,7 +395,7 @@ Public Class Form1
         strTime.Text = "n/a"
         strFileselection.Text = ""
         strFiledestination.Text = ""
-        ProgressBar1.Value = "0"
+        ProgressBar1.Value = 0
         strVideoresolution.Enabled = True
         strMaxfilesize.Enabled = True
         strAudiobitrate.Enabled = True
