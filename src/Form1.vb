@@ -599,7 +599,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub strStopposition_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles strRecordingtime.KeyPress
+    Private Sub strRecordingtime_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles strRecordingtime.KeyPress
 
         'Only numbers are allowed for the recordingtime
 
